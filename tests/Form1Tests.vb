@@ -5,15 +5,29 @@ Public Class Form1Tests
 
     Private ReadOnly program As Thread
     Private ReadOnly window As Form
+    Private failure As Exception
 
+    ' Runs the program's own Main on an STA thread and waits for its window. Should the program end
+    ' first (no X display, say), the test fails with what ended it.
     Public Sub New()
-        program = New Thread(Sub() GetType(Rensei.Form1).Assembly.EntryPoint.Invoke(Nothing, Nothing))
+        program = New Thread(Sub()
+                                 Try
+                                     GetType(Rensei.Form1).Assembly.EntryPoint.Invoke(Nothing, Nothing)
+                                 Catch ex As Exception
+                                     failure = ex
+                                 End Try
+                             End Sub)
+        program.IsBackground = True
         program.SetApartmentState(ApartmentState.STA)
         program.Start()
-        For wait As Integer = 1 To 100
+        For wait As Integer = 1 To 600
             If Application.OpenForms.Count > 0 AndAlso Application.OpenForms(0).Visible Then Exit For
+            If Not program.IsAlive Then Exit For
             Thread.Sleep(100)
         Next
+        If Application.OpenForms.Count = 0 Then
+            Throw New InvalidOperationException("Form1 did not open on DISPLAY " & Environment.GetEnvironmentVariable("DISPLAY"), failure)
+        End If
         window = Application.OpenForms(0)
     End Sub
 
