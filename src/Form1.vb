@@ -11,6 +11,8 @@ Partial Public Class Form1
 
     End Sub
 
+    Private closeRequested As Boolean          ' the window was closed during a run
+
     '*********************************** 
     '　２体ばね系の運動方程式
     '***********************************
@@ -59,16 +61,24 @@ Partial Public Class Form1
         For i = 1 To 2
             Graphics1.DrawLine(Pens.Black, CInt(xr + L0 * i), 85, CInt(xr + L0 * i), 100)
         Next                                            '目盛の描画'
+        Graphics1.Dispose()
 
         t = 0
         ' Steps until the trace reaches y = 400. With dt = 0.005 and tb = 1 that is t = 300, or
-        ' 60000 steps; with tb = 50 it is 1200 steps.
+        ' 60000 steps; with tb = 50 it is 1200 steps. Every 100 steps the window answers (under Mono
+        ' each DoEvents waits some 15 ms): 開始 waits until the run is over, and 終了 ends the run,
+        ' then closes the window.
+        StartButton.Enabled = False
         Do While (100 + t * tb) <= 400
             Keisan(N, m, k, v, x, t, dt)
             Spring(xr, L0, N, x)
             Graph(N, L0, x, t, tb)
             t = t + dt
+            If CInt(t / dt) Mod 100 = 0 Then System.Windows.Forms.Application.DoEvents()
+            If closeRequested Then Exit Do
         Loop
+        StartButton.Enabled = True
+        If closeRequested Then Me.Close()
 
     End Sub
 
@@ -159,7 +169,8 @@ Partial Public Class Form1
         ' After the loop above, i equals n+1, so this draws the last spring's end to the right
         ' wall.
         g.DrawLine(Pens.Blue, Xs(i), Y(i), CInt(xr + 3 * L0), Y(i) - 10)
-
+        g.Dispose()
+        b.Dispose()
 
     End Sub
 
@@ -181,7 +192,19 @@ Partial Public Class Form1
         g.FillRectangle(b, CInt(xptl + L0 + x(1)), CInt(100 + t * tb), 1, 1)
         g.FillRectangle(c, CInt(xptl + L0 * 2 + x(2)), CInt(100 + t * tb), 1, 1)
         '描画（最後の2つの数字はドットの大きさを示す）
+        g.Dispose()
+        b.Dispose()
+        c.Dispose()
 
+    End Sub
+
+    ' A close during a run waits until the loop has stopped: inside its DoEvents, Mono would take
+    ' the message that ends the program.
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If Not StartButton.Enabled Then
+            e.Cancel = True
+            closeRequested = True
+        End If
     End Sub
 
     Private Sub StopButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopButton.Click

@@ -115,4 +115,13 @@ Public Class Form1Tests
         Assert.True(window.IsDisposed)
     End Sub
 
+    ' With the default inputs (t-axis scale 1) a run takes some 60000 steps; 終了 ends it at once.
+    <Fact>
+    Public Sub StopDuringARunEndsTheProgram()
+        window.BeginInvoke(New MethodInvoker(Sub() CType(window.Controls("StartButton"), Button).PerformClick()))
+        window.BeginInvoke(New MethodInvoker(Sub() CType(window.Controls("StopButton"), Button).PerformClick()))
+        Assert.True(program.Join(10000))
+        Assert.True(window.IsDisposed)
+    End Sub
+
 End Class
