@@ -58,7 +58,7 @@ Partial Public Class Form1
         Graphics1.DrawLine(Pens.Black, xr, 100, CInt(xr + L0 * 3), 100)                 '台の描画'
         Graphics1.DrawLine(Pens.Black, xr, 65, xr, 100)
         Graphics1.DrawLine(Pens.Black, CInt(xr + L0 * 3), 65, CInt(xr + L0 * 3), 100)
-        For i = 1 To 2
+        For i = 1 To N
             Graphics1.DrawLine(Pens.Black, CInt(xr + L0 * i), 85, CInt(xr + L0 * i), 100)
         Next                                            '目盛の描画'
         Graphics1.Dispose()
